@@ -293,6 +293,10 @@ Partial Class Main
            TextBox_SS741, TextBox_SS742, TextBox_SS743, TextBox_SS744, TextBox_SS745, TextBox_SS746, TextBox_SS747, TextBox_SS748, TextBox_SS749, TextBox_SS750,
            TextBox_SS751, TextBox_SS752, TextBox_SS753, TextBox_SS754, TextBox_SS755, TextBox_SS756, TextBox_SS757, TextBox_SS758, TextBox_SS759, TextBox_SS760 As New TextBox
     Friend WithEvents TabControl1 As New TabControl
+    Friend WithEvents MenuStrip1 As New MenuStrip
+    Friend WithEvents FileToolStripMenuItem As New ToolStripMenuItem("File")
+    Friend WithEvents OpenToolStripMenuItem As New ToolStripMenuItem("Open")
+    Friend WithEvents SaveToolStripMenuItem As New ToolStripMenuItem("Save")
 
     Private Sub InitializeComponent()
         For iTab = 1 To 8
@@ -300,7 +304,11 @@ Partial Class Main
         Next
         Me.TabControl1.Dock = DockStyle.Fill
         Me.ClientSize = New System.Drawing.Size(700, 500)
+        Me.FileToolStripMenuItem.DropDownItems.AddRange({Me.OpenToolStripMenuItem, Me.SaveToolStripMenuItem})
+        Me.MenuStrip1.Items.Add(Me.FileToolStripMenuItem)
         Me.Controls.Add(Me.TabControl1)
+        Me.Controls.Add(Me.MenuStrip1)
+        Me.MainMenuStrip = Me.MenuStrip1
         Me.Text = "Mouse_Click"
     End Sub
 
