@@ -297,6 +297,8 @@ Partial Class Main
     Friend WithEvents FileToolStripMenuItem As New ToolStripMenuItem("File")
     Friend WithEvents OpenToolStripMenuItem As New ToolStripMenuItem("Open")
     Friend WithEvents SaveToolStripMenuItem As New ToolStripMenuItem("Save")
+    Friend WithEvents HelpToolStripMenuItem As New ToolStripMenuItem("Help")
+    Friend WithEvents HelpToolStripMenuItem1 As New ToolStripMenuItem("Help")
 
     Private Sub InitializeComponent()
         For iTab = 1 To 8
@@ -305,7 +307,8 @@ Partial Class Main
         Me.TabControl1.Dock = DockStyle.Fill
         Me.ClientSize = New System.Drawing.Size(700, 500)
         Me.FileToolStripMenuItem.DropDownItems.AddRange({Me.OpenToolStripMenuItem, Me.SaveToolStripMenuItem})
-        Me.MenuStrip1.Items.Add(Me.FileToolStripMenuItem)
+        Me.HelpToolStripMenuItem.DropDownItems.Add(Me.HelpToolStripMenuItem1)
+        Me.MenuStrip1.Items.AddRange({Me.FileToolStripMenuItem, Me.HelpToolStripMenuItem})
         Me.Controls.Add(Me.TabControl1)
         Me.Controls.Add(Me.MenuStrip1)
         Me.MainMenuStrip = Me.MenuStrip1

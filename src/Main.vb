@@ -84,4 +84,8 @@ Public Class Main
         CommonProgram.GetFileOnlyName(FileName, Initial_FileName)
     End Sub
 
+    Private Sub HelpToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles HelpToolStripMenuItem1.Click
+        CommonProgram.Show_HTMLHelp(Me.Handle.ToInt32, Application.StartupPath & "\Mouse_Click.chm")
+    End Sub
+
 End Class

@@ -106,4 +106,11 @@ Public Class MainWindowTests
         Assert.Equal(4, Form.TextBox_X(3, 7).SelectionLength)
     End Sub
 
+    <Fact>
+    Public Sub ShowHTMLHelp_OpensTheHelpFileBesideTheExe_AndFailsOnAMissingOne()
+        Dim ExeFolder = IO.Path.GetDirectoryName(GetType(CommonProgram).Assembly.Location)
+        Assert.NotEqual(0, CommonProgram.Show_HTMLHelp(0, ExeFolder & "\Mouse_Click.chm"))
+        Assert.Equal(0, CommonProgram.Show_HTMLHelp(0, ExeFolder & "\Missing.chm"))
+    End Sub
+
 End Class
