@@ -6,7 +6,7 @@ Public Class FileEncryption
 
     Public Shared Sub DecryptFile(ByVal inFile As String, ByVal outFile As String, ByVal password As String)
         Dim Data() As Byte = System.IO.File.ReadAllBytes(inFile)
-        ' The salt is read before the key is made; a file shorter than the salt throws there.
+        ' The first 16 bytes are the salt; a file shorter than that throws.
         Using Key As New System.Security.Cryptography.Rfc2898DeriveBytes(password, Data.Take(16).ToArray()),
               Aes As System.Security.Cryptography.Aes = System.Security.Cryptography.Aes.Create()
             Aes.Key = Key.GetBytes(32)
