@@ -158,7 +158,7 @@ Public Class CommonProgram    'Helpコマンドの定数宣言, HtmlHelp関数�
         Try
             'リストから選択するアイテムのフィルター名とファイルインデックスを設定する
             ofd.Filter = sFilter
-            'リスト中で初期表示されているアイテムの位置を0から始まるインデックス番号で指定
+            'リスト中で初期表示されているアイテムの位置を1から始まるインデックス番号で指定
             ofd.FilterIndex = File_Index
             'ダイアログボックスのタイトル設定
             ofd.Title = Dialog_Title
