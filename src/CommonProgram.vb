@@ -10,10 +10,9 @@ Public Class CommonProgram    'Helpコマンドの定数宣言, HtmlHelp関数�
     ''' </summary>
     Private Declare Ansi Function HtmlHelp Lib "hhctrl.ocx" Alias "HtmlHelpA" (ByVal hwndCaller As Integer, ByVal pszFile As String, ByVal uCommand As Integer, ByVal dwData As Integer) As Integer
     ''' <summary>
-    ''' The S suffix makes this a Short literal, which is widened to Integer. HH_DISPLAY_TOC opens
-    ''' the help file with its contents tab shown.
+    ''' HH_DISPLAY_TOC opens the help file with its contents tab shown.
     ''' </summary>
-    Private Const HH_DISPLAY_TOC As Integer = &H1S
+    Private Const HH_DISPLAY_TOC As Integer = &H1
 
     ''' <summary>
     ''' User_Name is filled by Registration_Check. UserPassword_Check is 1 after a registration file
