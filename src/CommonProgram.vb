@@ -290,8 +290,8 @@ Public Class CommonProgram    'Helpコマンドの定数宣言, HtmlHelp関数�
         Dim Length_FullName As Integer      'フルパスファイル名長
         Dim Length_OnlyName As Integer      'ファイル名（拡張子付き）長
         Dim Length_BaseName As Integer      'ファイル名（拡張子抜き）長
-        Dim N_Length_FolderName As Integer  'フォルダー名長
-        Dim Length_Extension As Integer     'ファイル名中のピリオドの個数
+        Dim Length_FolderName As Integer    'フォルダー名長
+        Dim N_Period As Integer             'ファイル名中のピリオドの個数
 
         ' Worked example: "C:\data\plan.v2.DAT" has length 19 and its last backslash at position
         ' 8, so Length_OnlyName is 11, FileOnlyName is "plan.v2.DAT" and FolderName is the first 7
@@ -307,15 +307,15 @@ Public Class CommonProgram    'Helpコマンドの定数宣言, HtmlHelp関数�
         Next i
         FileOnlyName = FileFullName.Substring(Length_FullName - Length_OnlyName, Length_OnlyName)
 
-        N_Length_FolderName = Length_FullName - Length_OnlyName - 1
-        FolderName = FileFullName.Substring(0, N_Length_FolderName)
+        Length_FolderName = Length_FullName - Length_OnlyName - 1
+        FolderName = FileFullName.Substring(0, Length_FolderName)
 
         ' The count only shows whether any dot exists; the split below always uses the last dot,
         ' however many there are.
-        Call FindCharacter_fromString(FileOnlyName, ".", Length_Extension)
+        Call FindCharacter_fromString(FileOnlyName, ".", N_Period)
         ' With no dot the whole name is the base name and Extension is empty, so "readme" gives
         ' base "readme" and extension "".
-        If Length_Extension = 0 Then
+        If N_Period = 0 Then
             FileBaseName = FileOnlyName
             Extension = ""
             Exit Sub
@@ -351,11 +351,11 @@ Public Class CommonProgram    'Helpコマンドの定数宣言, HtmlHelp関数�
         '   N_FindString : 検索される文字列の検出数
 
         N_FindString = 0
-        Dim N1 As Integer = InputString.Length
-        Dim N2 As Integer = FindString.Length
-        If N1 < N2 Then Exit Sub
-        For i = 1 To N1 - N2 + 1
-            If InputString.Substring(i - 1, N2) = FindString Then
+        Dim Length_InputString As Integer = InputString.Length
+        Dim Length_FindString As Integer = FindString.Length
+        If Length_InputString < Length_FindString Then Exit Sub
+        For i = 1 To Length_InputString - Length_FindString + 1
+            If InputString.Substring(i - 1, Length_FindString) = FindString Then
                 N_FindString = N_FindString + 1
             End If
         Next
@@ -369,15 +369,15 @@ Public Class CommonProgram    'Helpコマンドの定数宣言, HtmlHelp関数�
         ' with only a trailing quote also loses it. The input must be at least one character long:
         ' an empty string throws at the first Substring, and a lone quote is emptied by the first
         ' check and then throws at the second.
-        Dim i As Integer = InputString.Length 'InputString長
+        Dim Length_InputString As Integer = InputString.Length 'InputString長
 
-        If InputString.Substring(i - 1, 1) = """" Then
-            InputString = InputString.Substring(0, i - 1)
+        If InputString.Substring(Length_InputString - 1, 1) = """" Then
+            InputString = InputString.Substring(0, Length_InputString - 1)
         End If
         ' The length is read again because the trailing quote may already have been removed.
-        i = InputString.Length 'InputString長
+        Length_InputString = InputString.Length 'InputString長
         If InputString.Substring(0, 1) = """" Then
-            InputString = InputString.Substring(1, i - 1)
+            InputString = InputString.Substring(1, Length_InputString - 1)
         End If
         Return
 
